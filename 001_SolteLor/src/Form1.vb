@@ -11,6 +11,7 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RBtnFront.Checked = True
         RBtnBack.Checked = False
+        ChkRotate.Checked = True
 
         fname = ""
         pname = "part"
@@ -47,6 +48,22 @@ Public Class Form1
             rotate = 1
         Else
             rotate = 0
+        End If
+    End Sub
+
+    Private Sub ChkMirror_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkMirror.CheckedChanged
+        If ChkMirror.Checked = True Then
+            mirror = 1
+        Else
+            mirror = 0
+        End If
+    End Sub
+
+    Private Sub RBtnFront_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBtnFront.CheckedChanged
+        If RBtnFront.Checked = True Then
+            side = "f"
+        Else
+            side = "b"
         End If
     End Sub
 
