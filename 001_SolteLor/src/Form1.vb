@@ -35,9 +35,9 @@ Public Class Form1
         If fd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Dim str As String
             For Each str In fd.FileNames
-                ' Drops the first path.Length characters (3 for "C:\") whatever the drive, so
-                ' C:\jobs\a.DXF is listed as jobs\a.DXF.
-                str = str.Substring(path.Length)
+                ' Drops path ("C:\") from a file on that drive, so C:\jobs\a.DXF is listed as
+                ' jobs\a.DXF; a file elsewhere is listed whole.
+                If str.StartsWith(path, StringComparison.OrdinalIgnoreCase) Then str = str.Substring(path.Length)
                 lbFilename.Items.Add(str)
             Next
         End If
@@ -75,12 +75,11 @@ Public Class Form1
         For Each fname In lbFilename.Items
             ' LastIndexOf gives -1 when there is no backslash, so +1 keeps the whole name.
             pname = fname.Substring((fname.LastIndexOf("\")) + 1)
-            ' Cuts the last 4 characters, which assumes a dot and a three-letter extension:
-            ' "bracket.DXF" becomes "bracket".
-            pname = pname.Substring(0, pname.Length - 4)
-            ' Text is converted implicitly, so empty or non-numeric input throws here.
-            thick = tbThick.Text
-            quantity = tbQuantity.Text
+            ' Cuts the extension: "bracket.DXF" becomes "bracket".
+            pname = pname.Substring(0, pname.Length - IO.Path.GetExtension(pname).Length)
+            ' Text is converted implicitly; empty or non-numeric input gives 0.
+            If IsNumeric(tbThick.Text) Then thick = tbThick.Text Else thick = 0
+            If IsNumeric(tbQuantity.Text) Then quantity = tbQuantity.Text Else quantity = 0
             ' Gives e.g. "jobs\a.DXF, a,,, 2, steel,, 5, 1, 0, f", with empty fields after the
             ' part name and after the material.
             kcdwStr = fname & ", " & _

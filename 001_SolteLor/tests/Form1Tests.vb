@@ -57,6 +57,16 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Add_GivesZeroForAnEmptyOrNonNumericBox()
+        Using f = ShowForm()
+            CType(Ctl(f, "lbFilename"), ListBox).Items.Add("jobs\bracket.DXF")
+            Ctl(f, "tbQuantity").Text = "five"
+            Click(f, "btnAdd")
+            Assert.Equal("jobs\bracket.DXF, bracket,,, 0, ,, 0, 1, 0, f", CType(Ctl(f, "cmbKCDw"), ComboBox).Items(0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Save_WritesTheLinesToATPfilesAndClearsTheLabel()
         Using f = ShowForm()
             FillIn(f)

@@ -46,10 +46,9 @@ class TcpSocket
             Socket sock=null;
             try
             {
-			sock = new Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp);
+			sock = new Socket(SocketType.Stream, ProtocolType.Tcp);
 
-			// Uses only the first resolved address, and the socket is IPv4-only, so an IPv6-first
-			// result fails to connect.
+			// Uses only the first resolved address, IPv4 or IPv6: the socket is dual-mode.
 			IPEndPoint ipep = new IPEndPoint(Dns.GetHostEntry(server).AddressList[0], servPort);
 
 			// Connect to the server
