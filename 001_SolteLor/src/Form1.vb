@@ -23,7 +23,7 @@ Public Class Form1
         material = ""
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
+    Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         Dim fd As OpenFileDialog = New OpenFileDialog()
         lblFSaved.Text = ""
 
