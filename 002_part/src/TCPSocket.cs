@@ -55,7 +55,7 @@ class TcpSocket
 			sock.Connect(ipep);
 
 
-            Log.AddEntry(String.Format("Was able to open socket and about to write to it"));
+            Log.AddEntry("Was able to open socket and about to write to it");
 
             
 		
@@ -78,7 +78,7 @@ class TcpSocket
             {                
                 // Runs even when the Socket constructor threw, in which case sock is still null.
                 sock.Close();
-                Log.AddEntry(String.Format("Closed socket"));
+                Log.AddEntry("Closed socket");
             
             }
 
