@@ -99,10 +99,8 @@ Public Class Form1
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' Overwrites ATPfiles.txt on each save.
         sw = New IO.StreamWriter(path & "ATPfiles.txt")
-        Dim s As String
         For Each file In cmbKCDw.Items
-            s = file.ToString
-            sw.WriteLine(s)
+            sw.WriteLine(file.ToString)
         Next file
         sw.Close()
         lblFSaved.Text = "File Saved"
